@@ -1,0 +1,61 @@
+Imports System.Drawing.Imaging
+
+Public Class CImgHelper
+
+    Public Function SavePhoto(ByVal src As String, ByVal dest As String, ByVal w As Integer) As Boolean
+
+        Dim img As Image = Image.FromFile(src)
+        Dim z As Bitmap
+
+        ' Only wider images are scaled; narrower or equal ones are saved at their own size.
+        If img.Width > w Then
+            ' h is the shrink ratio; e.g. 4000x3000 with w=800 gives h=5 and an 800x600 bitmap.
+            Dim h As Double = img.Width / w
+            z = New Bitmap(w, CInt(img.Height / h))
+            Dim r As New Rectangle(0, 0, w, z.Height)
+            Dim g As Graphics = Graphics.FromImage(z)
+
+            g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
+            g.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
+            g.InterpolationMode = Drawing2D.InterpolationMode.High
+
+            g.DrawImage(img, r, 0, 0, img.Width, img.Height, GraphicsUnit.Pixel)
+        Else
+            z = img
+        End If
+
+        '保存到文件里
+        'jpg压缩
+        Dim enc() As ImageCodecInfo = ImageCodecInfo.GetImageEncoders()
+        Dim codec As ImageCodecInfo = Nothing
+        Dim Index As Integer = 0
+        ' codec stays Nothing if no encoder reports JPEG.
+        For Index = 0 To enc.Length - 1
+            If (enc(Index).FormatDescription.Equals("JPEG")) Then
+                codec = enc(Index)
+                Exit For
+            End If
+        Next Index
+
+        Dim newParams As EncoderParameters
+        Dim newParam As EncoderParameter
+        Dim newQuality As Long
+        Dim newQualityEncoder As Encoder
+
+        newQualityEncoder = Encoder.Quality
+        newParams = New EncoderParameters(1)
+        ' 100 is the top of the 0-100 JPEG quality scale.
+        newQuality = 100
+        newParam = New EncoderParameter(newQualityEncoder, newQuality)
+        newParams.Param(0) = newParam
+        z.Save(dest, codec, newParams)
+
+        ' Clean up
+
+        z.Dispose()
+        img.Dispose()
+
+        Return True
+    End Function
+
+End Class
