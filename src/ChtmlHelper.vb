@@ -5,7 +5,7 @@ Imports Microsoft.VisualBasic
 Public Class ChtmlHelper
 
     ''' <summary>
-    ''' Each entry in files is a full path; the text after its last backslash is the link target
+    ''' Each entry in files is a full path; the text after its last path separator is the link target
     ''' and, after th_ and its 1-based position, the thumbnail name.
     ''' </summary>
     Public Sub CreatePage(ByVal HTMLTitle As String, ByVal HTMLText As String, ByVal HTMLFileName As String, ByVal HTMLFolder As String, ByVal files As Array, _
@@ -39,7 +39,7 @@ Public Class ChtmlHelper
         For Each filter In files
             start = start + 1
             img = Image.FromFile(filter)
-            srcpos = filter.LastIndexOf("\")
+            srcpos = filter.LastIndexOf(Path.DirectorySeparatorChar)
             newfilename = filter.Substring(srcpos + 1)
             ' Only strictly taller images; square images match neither loop and get no entry.
             If img.Height > img.Width Then
@@ -63,7 +63,7 @@ Public Class ChtmlHelper
             start = start + 1
             img = Image.FromFile(filter)
 
-            srcpos = filter.LastIndexOf("\")
+            srcpos = filter.LastIndexOf(Path.DirectorySeparatorChar)
             newfilename = filter.Substring(srcpos + 1)
             If img.Width > img.Height Then
                 A = A + 1
@@ -85,7 +85,7 @@ Public Class ChtmlHelper
         HTMLData = HTMLData & "<CENTER><a href='" & HomeURL & "'>Home</a></center>" & vbCrLf
         HTMLData = HTMLData & "</BODY></HTML>"
 
-        ' HTMLFolder is joined without a separator, so it must end with a backslash.
+        ' HTMLFolder is joined without a separator, so it must end with a path separator.
         SaveTextToFile(HTMLData, HTMLFolder & HTMLFileName & ".html", "")
     End Sub
     ''' <summary>

@@ -82,11 +82,11 @@ Public Class frmMain
         ' C:\pics\cat.jpg as the third pick becomes th_3cat.jpg in the save folder.
         For Each fn In OpenFileDialog1.FileNames
             iImgCount += 1
-            ' When there is no backslash, LastIndexOf returns -1 and the whole string is kept.
-            pos = fn.LastIndexOf("\")
+            ' When there is no separator, LastIndexOf returns -1 and the whole string is kept.
+            pos = fn.LastIndexOf(Path.DirectorySeparatorChar)
             strFile = fn.Substring(pos + 1)
             barProgress.Increment(iImgCount)
-            imageHelper.SavePhoto(fn.ToString, txtSavetoFolder.Text & "\th_" & iImgCount & strFile, CInt(txtWidth.Text))
+            imageHelper.SavePhoto(fn.ToString, txtSavetoFolder.Text & Path.DirectorySeparatorChar & "th_" & iImgCount & strFile, CInt(txtWidth.Text))
         Next
 
         MessageBox.Show("Success! " & iImgCount & " images were processed.")
@@ -129,11 +129,11 @@ Public Class frmMain
 
         Dim objCHTMLHelper As New ChtmlHelper
         ' files keeps the selection from btnOpen, and the folder is passed with a trailing
-        ' backslash. The colours stay Nothing if never picked.
-        objCHTMLHelper.CreatePage(txtTitleTag.Text, txtText.Text, txtHTMLFilename.Text, txtSavetoFolder.Text & "\", files, txtMetaDesc.Text, txtAltTag.Text, txtKeywords.Text, txtFooterURL.Text, txtBannerURL.Text, BackgroundColor, FontColor)
+        ' separator. The colours stay Nothing if never picked.
+        objCHTMLHelper.CreatePage(txtTitleTag.Text, txtText.Text, txtHTMLFilename.Text, txtSavetoFolder.Text & Path.DirectorySeparatorChar, files, txtMetaDesc.Text, txtAltTag.Text, txtKeywords.Text, txtFooterURL.Text, txtBannerURL.Text, BackgroundColor, FontColor)
         Dim x As String
 
-        x = txtSavetoFolder.Text & "\" & txtHTMLFilename.Text & ".html"
+        x = txtSavetoFolder.Text & Path.DirectorySeparatorChar & txtHTMLFilename.Text & ".html"
 
         If MessageBox.Show("HTML page created! Do you want to open it in your default browser?", "Open HTML file", MessageBoxButtons.YesNo) = DialogResult.Yes Then
             Process.Start(x)
@@ -149,7 +149,7 @@ Public Class frmMain
         End If
 
         ' The banner always lands as banner.jpg in the save folder, overwriting any earlier one.
-        Dim fileNew As String = txtSavetoFolder.Text & "\banner.jpg"
+        Dim fileNew As String = txtSavetoFolder.Text & Path.DirectorySeparatorChar & "banner.jpg"
 
         If File.Exists(fileName) Then
             File.Copy(fileName, fileNew, True)

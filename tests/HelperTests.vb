@@ -1,4 +1,5 @@
 Imports System.Drawing.Imaging
+Imports System.Text.RegularExpressions
 
 Public Class HelperTests
     Implements IDisposable
@@ -43,6 +44,38 @@ Public Class HelperTests
     Public Sub SaveTextToFileFailsWhenTheFolderIsMissing()
         Dim helper As New webbgallery1.ChtmlHelper
         Assert.False(helper.SaveTextToFile("x", Path.Combine(folder, "missing", "index.html")))
+    End Sub
+
+    <Fact>
+    Public Sub CreatePageLinksPortraitsThenLandscapesByPosition()
+        ' Positions 1..10: landscape, portrait, square, then four portraits and three landscapes.
+        Dim shapes As String = "lpspppplll"
+        Dim files(shapes.Length - 1) As String
+        For i As Integer = 0 To shapes.Length - 1
+            Dim w As Integer = If(shapes(i) = "p"c, 30, 40)
+            Dim h As Integer = If(shapes(i) = "l"c, 30, 40)
+            files(i) = Picture(shapes(i) & ".jpg", w, h)
+        Next
+
+        Dim helper As New webbgallery1.ChtmlHelper
+        helper.CreatePage("My title", "Header", "index", folder & Path.DirectorySeparatorChar, files,
+                          "desc", "pic", "a,b", "http://home/", "http://banner/", "#FF0000", "#000080")
+        Dim html As String = File.ReadAllText(Path.Combine(folder, "index.html"))
+
+        Assert.Contains("<TITLE>My title</TITLE>", html)
+        Assert.Contains("<BODY BGCOLOR='#FF0000' TEXT='#000080'>", html)
+        Assert.Contains("<A HREF='p.jpg'><IMG SRC='th_2p.jpg' ALT='pic2'", html)
+        Dim thumbs As New List(Of String)
+        For Each m As Match In Regex.Matches(html, "SRC='(th_[^']*)'")
+            thumbs.Add(m.Groups(1).Value)
+        Next
+        Assert.Equal({"th_2p.jpg", "th_4p.jpg", "th_5p.jpg", "th_6p.jpg", "th_7p.jpg",
+                      "th_1l.jpg", "th_8l.jpg", "th_9l.jpg", "th_10l.jpg"}, thumbs)
+        Dim perRow As New List(Of Integer)
+        For Each row As String In Regex.Split(html, "</TR><TR>")
+            perRow.Add(Regex.Matches(row, "<IMG SRC='th_").Count)
+        Next
+        Assert.Equal({4, 1, 3, 1}, perRow)
     End Sub
 
 End Class
