@@ -32,6 +32,7 @@ Partial Class frmMain
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
         Me.lblSavetoFolder = New System.Windows.Forms.Label()
         Me.txtSavetoFolder = New System.Windows.Forms.TextBox()
+        Me.btnSavetoFolder = New System.Windows.Forms.Button()
         Me.btnQuit = New System.Windows.Forms.Button()
         Me.barProgress = New System.Windows.Forms.ProgressBar()
         Me.tabCtrl = New System.Windows.Forms.TabControl()
@@ -132,6 +133,15 @@ Partial Class frmMain
         Me.txtSavetoFolder.Size = New System.Drawing.Size(161, 20)
         Me.txtSavetoFolder.TabIndex = 10
         '
+        'btnSavetoFolder
+        '
+        Me.btnSavetoFolder.Location = New System.Drawing.Point(196, 133)
+        Me.btnSavetoFolder.Name = "btnSavetoFolder"
+        Me.btnSavetoFolder.Size = New System.Drawing.Size(75, 23)
+        Me.btnSavetoFolder.TabIndex = 11
+        Me.btnSavetoFolder.Text = "Browse ..."
+        Me.btnSavetoFolder.UseVisualStyleBackColor = True
+        '
         'btnQuit
         '
         Me.btnQuit.Location = New System.Drawing.Point(487, 366)
@@ -169,6 +179,7 @@ Partial Class frmMain
         Me.tabPageThumbs.Controls.Add(Me.lblWidth)
         Me.tabPageThumbs.Controls.Add(Me.lblSavetoFolder)
         Me.tabPageThumbs.Controls.Add(Me.txtSavetoFolder)
+        Me.tabPageThumbs.Controls.Add(Me.btnSavetoFolder)
         Me.tabPageThumbs.Location = New System.Drawing.Point(4, 22)
         Me.tabPageThumbs.Name = "tabPageThumbs"
         Me.tabPageThumbs.Padding = New System.Windows.Forms.Padding(3)
@@ -424,6 +435,7 @@ Partial Class frmMain
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents lblSavetoFolder As System.Windows.Forms.Label
     Friend WithEvents txtSavetoFolder As System.Windows.Forms.TextBox
+    Friend WithEvents btnSavetoFolder As System.Windows.Forms.Button
     Friend WithEvents btnQuit As System.Windows.Forms.Button
     Friend WithEvents barProgress As System.Windows.Forms.ProgressBar
     Friend WithEvents tabCtrl As System.Windows.Forms.TabControl

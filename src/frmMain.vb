@@ -94,7 +94,7 @@ Public Class frmMain
         blnThumnbsCreated = True
 
     End Sub
-    Private Sub btnSavetoFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSavetoFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSavetoFolder.Click
 
         If FolderBrowserDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             txtSavetoFolder.Text = FolderBrowserDialog1.SelectedPath
