@@ -20,6 +20,7 @@ Public Class CImgHelper
             g.InterpolationMode = Drawing2D.InterpolationMode.High
 
             g.DrawImage(img, r, 0, 0, img.Width, img.Height, GraphicsUnit.Pixel)
+            g.Dispose()
         Else
             z = img
         End If
@@ -48,12 +49,13 @@ Public Class CImgHelper
         newQuality = 100
         newParam = New EncoderParameter(newQualityEncoder, newQuality)
         newParams.Param(0) = newParam
-        z.Save(dest, codec, newParams)
-
-        ' Clean up
-
-        z.Dispose()
-        img.Dispose()
+        Try
+            z.Save(dest, codec, newParams)
+        Finally
+            ' Clean up
+            z.Dispose()
+            img.Dispose()
+        End Try
 
         Return True
     End Function
