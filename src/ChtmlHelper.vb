@@ -16,7 +16,7 @@ Public Class ChtmlHelper
         Dim newfilename As String
         HTMLData = "<HTML>" & vbCrLf
         HTMLData = HTMLData & "<HEAD>" & vbCrLf
-        HTMLData = HTMLData & "<META HTTP-EQUIV='Content-Type' CONTENT='text/html; charset=iso-8859-1'>" & vbCrLf
+        HTMLData = HTMLData & "<META HTTP-EQUIV='Content-Type' CONTENT='text/html; charset=utf-8'>" & vbCrLf
         ' Values are inserted as is inside single-quoted attributes, so they must not contain a
         ' single quote.
         HTMLData = HTMLData & "<META NAME='Description' CONTENT='" & MetaDesc & "'>" & vbCrLf
@@ -30,7 +30,7 @@ Public Class ChtmlHelper
         HTMLData = HTMLData & "<FONT SIZE='+2' FACE='Times'>" & HTMLText & "</FONT>" & vbCrLf
         HTMLData = HTMLData & "</TD></TR></TABLE><BR>" & vbCrLf
 
-        HTMLData = HTMLData & "<TABLE BORDER=0 BGCOLOR=''><TR>" & vbCrLf
+        HTMLData = HTMLData & "<TABLE BORDER=0 BGCOLOR=''><TR><TD>" & vbCrLf
         HTMLData = HTMLData & "<TABLE BORDER=0 BGCOLOR=''><TR>" & vbCrLf
         Dim A As Integer = 0
         Dim filter As String
@@ -41,7 +41,7 @@ Public Class ChtmlHelper
             img = Image.FromFile(filter)
             srcpos = filter.LastIndexOf(Path.DirectorySeparatorChar)
             newfilename = filter.Substring(srcpos + 1)
-            ' Only strictly taller images; square images match neither loop and get no entry.
+            ' Only strictly taller images; square images go with the landscape ones.
             If img.Height > img.Width Then
                 count = count + 1
                 HTMLData = HTMLData & "<TD><CENTER><A HREF='" & newfilename & "'>" & _
@@ -53,6 +53,7 @@ Public Class ChtmlHelper
                     count = 0
                 End If
             End If
+            img.Dispose()
         Next
         ' Reset so each file keeps the same position number in both passes, matching its th_
         ' thumbnail.
@@ -65,7 +66,7 @@ Public Class ChtmlHelper
 
             srcpos = filter.LastIndexOf(Path.DirectorySeparatorChar)
             newfilename = filter.Substring(srcpos + 1)
-            If img.Width > img.Height Then
+            If img.Width >= img.Height Then
                 A = A + 1
                 HTMLData = HTMLData & "<TD><CENTER><A HREF='" & newfilename & "'>" & _
                 "<IMG SRC='" & "th_" & start & newfilename & "' ALT='" & ImgAltTag & start & "'   BORDER=0>" & _
@@ -75,24 +76,27 @@ Public Class ChtmlHelper
                     A = 0
                 End If
             End If
+            img.Dispose()
         Next
-        HTMLData = HTMLData & "</TR></TABLE>" & vbCrLf
+        HTMLData = HTMLData & "</TR></TABLE></TD></TR></TABLE>" & vbCrLf
         HTMLData = HTMLData & "<center>&nbsp;</center>" & vbCrLf
         HTMLData = HTMLData & "<center>&nbsp;</center>" & vbCrLf
         ' Expects banner.jpg next to the page.
-        HTMLData = HTMLData & "<center><a href='" & BannerURL & "'><img border='0' src='banner.jpg' ></center>" & vbCrLf
+        HTMLData = HTMLData & "<center><a href='" & BannerURL & "'><img border='0' src='banner.jpg' ></a></center>" & vbCrLf
         HTMLData = HTMLData & "<CENTER>&nbsp;</CENTER>" & vbCrLf
         HTMLData = HTMLData & "<CENTER><a href='" & HomeURL & "'>Home</a></center>" & vbCrLf
         HTMLData = HTMLData & "</BODY></HTML>"
 
         ' HTMLFolder is joined without a separator, so it must end with a path separator.
-        SaveTextToFile(HTMLData, HTMLFolder & HTMLFileName & ".html", "")
+        Dim ErrInfo As String = ""
+        If Not SaveTextToFile(HTMLData, HTMLFolder & HTMLFileName & ".html", ErrInfo) Then Throw New IOException(ErrInfo)
     End Sub
     ''' <summary>
-    ''' Returns True only when writing and closing succeed; any exception yields False.
+    ''' Returns True only when writing and closing succeed; any exception yields False, with its
+    ''' message in ErrInfo.
     ''' </summary>
     Public Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, _
-           Optional ByVal ErrInfo As String = "") As Boolean
+           Optional ByRef ErrInfo As String = "") As Boolean
         Dim bAns As Boolean = False
         Dim objReader As StreamWriter
         Try

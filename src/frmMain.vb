@@ -85,7 +85,7 @@ Public Class frmMain
             ' When there is no separator, LastIndexOf returns -1 and the whole string is kept.
             pos = fn.LastIndexOf(Path.DirectorySeparatorChar)
             strFile = fn.Substring(pos + 1)
-            barProgress.Increment(iImgCount)
+            barProgress.Increment(1)
             imageHelper.SavePhoto(fn.ToString, txtSavetoFolder.Text & Path.DirectorySeparatorChar & "th_" & iImgCount & strFile, CInt(txtWidth.Text))
         Next
 
@@ -130,7 +130,12 @@ Public Class frmMain
         Dim objCHTMLHelper As New ChtmlHelper
         ' files keeps the selection from btnOpen, and the folder is passed with a trailing
         ' separator. The colours stay Nothing if never picked.
-        objCHTMLHelper.CreatePage(txtTitleTag.Text, txtText.Text, txtHTMLFilename.Text, txtSavetoFolder.Text & Path.DirectorySeparatorChar, files, txtMetaDesc.Text, txtAltTag.Text, txtKeywords.Text, txtFooterURL.Text, txtBannerURL.Text, BackgroundColor, FontColor)
+        Try
+            objCHTMLHelper.CreatePage(txtTitleTag.Text, txtText.Text, txtHTMLFilename.Text, txtSavetoFolder.Text & Path.DirectorySeparatorChar, files, txtMetaDesc.Text, txtAltTag.Text, txtKeywords.Text, txtFooterURL.Text, txtBannerURL.Text, BackgroundColor, FontColor)
+        Catch ex As IOException
+            MessageBox.Show(ex.Message)
+            Exit Sub
+        End Try
         Dim x As String
 
         x = txtSavetoFolder.Text & Path.DirectorySeparatorChar & txtHTMLFilename.Text & ".html"

@@ -43,11 +43,13 @@ Public Class HelperTests
     <Fact>
     Public Sub SaveTextToFileFailsWhenTheFolderIsMissing()
         Dim helper As New webbgallery1.ChtmlHelper
-        Assert.False(helper.SaveTextToFile("x", Path.Combine(folder, "missing", "index.html")))
+        Dim errInfo As String = ""
+        Assert.False(helper.SaveTextToFile("x", Path.Combine(folder, "missing", "index.html"), errInfo))
+        Assert.NotEmpty(errInfo)
     End Sub
 
     <Fact>
-    Public Sub CreatePageLinksPortraitsThenLandscapesByPosition()
+    Public Sub CreatePageLinksPortraitsThenLandscapesAndSquaresByPosition()
         ' Positions 1..10: landscape, portrait, square, then four portraits and three landscapes.
         Dim shapes As String = "lpspppplll"
         Dim files(shapes.Length - 1) As String
@@ -58,11 +60,13 @@ Public Class HelperTests
         Next
 
         Dim helper As New webbgallery1.ChtmlHelper
-        helper.CreatePage("My title", "Header", "index", folder & Path.DirectorySeparatorChar, files,
+        helper.CreatePage("Café", "Header", "index", folder & Path.DirectorySeparatorChar, files,
                           "desc", "pic", "a,b", "http://home/", "http://banner/", "#FF0000", "#000080")
-        Dim html As String = File.ReadAllText(Path.Combine(folder, "index.html"))
+        Dim bytes As Byte() = File.ReadAllBytes(Path.Combine(folder, "index.html"))
+        Dim charset As String = Regex.Match(Text.Encoding.ASCII.GetString(bytes), "charset=([-\w]+)").Groups(1).Value
+        Dim html As String = Text.Encoding.GetEncoding(charset).GetString(bytes)
 
-        Assert.Contains("<TITLE>My title</TITLE>", html)
+        Assert.Contains("<TITLE>Café</TITLE>", html)
         Assert.Contains("<BODY BGCOLOR='#FF0000' TEXT='#000080'>", html)
         Assert.Contains("<A HREF='p.jpg'><IMG SRC='th_2p.jpg' ALT='pic2'", html)
         Dim thumbs As New List(Of String)
@@ -70,12 +74,15 @@ Public Class HelperTests
             thumbs.Add(m.Groups(1).Value)
         Next
         Assert.Equal({"th_2p.jpg", "th_4p.jpg", "th_5p.jpg", "th_6p.jpg", "th_7p.jpg",
-                      "th_1l.jpg", "th_8l.jpg", "th_9l.jpg", "th_10l.jpg"}, thumbs)
+                      "th_1l.jpg", "th_3s.jpg", "th_8l.jpg", "th_9l.jpg", "th_10l.jpg"}, thumbs)
         Dim perRow As New List(Of Integer)
         For Each row As String In Regex.Split(html, "</TR><TR>")
             perRow.Add(Regex.Matches(row, "<IMG SRC='th_").Count)
         Next
-        Assert.Equal({4, 1, 3, 1}, perRow)
+        Assert.Equal({4, 1, 3, 2}, perRow)
+
+        Assert.Throws(Of IOException)(Sub() helper.CreatePage("t", "h", "index", Path.Combine(folder, "missing") & Path.DirectorySeparatorChar, files,
+                                                               "", "", "", "", "", "", ""))
     End Sub
 
 End Class
