@@ -5,7 +5,7 @@ Public Class frmMain
     Dim files As Array
     Dim pathfile As String
     Dim imgThumb As Drawing.Image = Nothing
-    Dim blnThumnbsCreated As Boolean
+    Dim blnThumbsCreated As Boolean
     Dim BackgroundColor, FontColor As String
 
     Public Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
@@ -15,11 +15,11 @@ Public Class frmMain
             ' All multiselected files share one folder, so the destination defaults to the source
             ' folder.
             pathfile = Path.GetDirectoryName(OpenFileDialog1.FileName)
-            txtSavetoFolder.Text = pathfile.ToString
+            txtSavetoFolder.Text = pathfile
         End If
 
     End Sub
-    Private Sub Form1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub frmMain_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
         If Not imgThumb Is Nothing Then
             e.Graphics.DrawImage(imgThumb, 30, 20, imgThumb.Width, imgThumb.Height)
@@ -30,8 +30,6 @@ Public Class frmMain
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         Dim imageHelper As New CImgHelper
-        Dim iTokenPos As Integer
-        Dim thFilename As String
         Dim iImgCount As Integer
 
         iImgCount = 0
@@ -86,12 +84,12 @@ Public Class frmMain
             pos = fn.LastIndexOf(Path.DirectorySeparatorChar)
             strFile = fn.Substring(pos + 1)
             barProgress.Increment(1)
-            imageHelper.SavePhoto(fn.ToString, txtSavetoFolder.Text & Path.DirectorySeparatorChar & "th_" & iImgCount & strFile, CInt(txtWidth.Text))
+            imageHelper.SavePhoto(fn, txtSavetoFolder.Text & Path.DirectorySeparatorChar & "th_" & iImgCount & strFile, CInt(txtWidth.Text))
         Next
 
         MessageBox.Show("Success! " & iImgCount & " images were processed.")
         ' This is set only after every file has been saved. It gates btnContinue1.
-        blnThumnbsCreated = True
+        blnThumbsCreated = True
 
     End Sub
     Private Sub btnSavetoFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSavetoFolder.Click
@@ -117,7 +115,7 @@ Public Class frmMain
 
     Private Sub btnContinue1_Click(sender As Object, e As EventArgs) Handles btnContinue1.Click
 
-        If blnThumnbsCreated = True Then
+        If blnThumbsCreated = True Then
             tabCtrl.SelectedTab = tabCtrl.TabPages("tabPageHTML")
         Else
             MessageBox.Show("You must create the thumbs before you can create the HTML file")
@@ -136,12 +134,12 @@ Public Class frmMain
             MessageBox.Show(ex.Message)
             Exit Sub
         End Try
-        Dim x As String
+        Dim htmlPath As String
 
-        x = txtSavetoFolder.Text & Path.DirectorySeparatorChar & txtHTMLFilename.Text & ".html"
+        htmlPath = txtSavetoFolder.Text & Path.DirectorySeparatorChar & txtHTMLFilename.Text & ".html"
 
         If MessageBox.Show("HTML page created! Do you want to open it in your default browser?", "Open HTML file", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-            Process.Start(x)
+            Process.Start(htmlPath)
         End If
 
     End Sub
