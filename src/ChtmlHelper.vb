@@ -11,9 +11,9 @@ Public Class ChtmlHelper
     Public Sub CreatePage(ByVal HTMLTitle As String, ByVal HTMLText As String, ByVal HTMLFileName As String, ByVal HTMLFolder As String, ByVal files As Array, _
                           ByVal MetaDesc As String, ByVal ImgAltTag As String, ByVal MetaKeywords As String, ByVal HomeURL As String, ByVal BannerURL As String, ByVal Backgroundcolor As String, ByVal Fontcolor As String)
         Dim HTMLData As String = ""
-        Dim start As Integer = 0
-        Dim count As Integer = 0
-        Dim newfilename As String
+        Dim position As Integer = 0
+        Dim portraitCount As Integer = 0
+        Dim fileName As String
         HTMLData = "<HTML>" & vbCrLf
         HTMLData = HTMLData & "<HEAD>" & vbCrLf
         HTMLData = HTMLData & "<META HTTP-EQUIV='Content-Type' CONTENT='text/html; charset=utf-8'>" & vbCrLf
@@ -32,48 +32,48 @@ Public Class ChtmlHelper
 
         HTMLData = HTMLData & "<TABLE BORDER=0 BGCOLOR=''><TR><TD>" & vbCrLf
         HTMLData = HTMLData & "<TABLE BORDER=0 BGCOLOR=''><TR>" & vbCrLf
-        Dim A As Integer = 0
-        Dim filter As String
+        Dim landscapeCount As Integer = 0
+        Dim filePath As String
         Dim img As Drawing.Image
         Dim srcpos As Integer = 0
-        For Each filter In files
-            start = start + 1
-            img = Image.FromFile(filter)
-            srcpos = filter.LastIndexOf(Path.DirectorySeparatorChar)
-            newfilename = filter.Substring(srcpos + 1)
+        For Each filePath In files
+            position = position + 1
+            img = Image.FromFile(filePath)
+            srcpos = filePath.LastIndexOf(Path.DirectorySeparatorChar)
+            fileName = filePath.Substring(srcpos + 1)
             ' Only strictly taller images; square images go with the landscape ones.
             If img.Height > img.Width Then
-                count = count + 1
-                HTMLData = HTMLData & "<TD><CENTER><A HREF='" & newfilename & "'>" & _
-                "<IMG SRC='" & "th_" & start & newfilename & "' ALT='" & ImgAltTag & start & "'   BORDER=0>" & _
+                portraitCount = portraitCount + 1
+                HTMLData = HTMLData & "<TD><CENTER><A HREF='" & fileName & "'>" & _
+                "<IMG SRC='" & "th_" & position & fileName & "' ALT='" & ImgAltTag & position & "'   BORDER=0>" & _
                 "<BR></A></CENTER></TD>" & vbCrLf
                 ' Portrait rows hold four thumbnails, landscape rows three.
-                If count = 4 Then
+                If portraitCount = 4 Then
                     HTMLData = HTMLData & "</TR><TR>" & vbCrLf
-                    count = 0
+                    portraitCount = 0
                 End If
             End If
             img.Dispose()
         Next
         ' Reset so each file keeps the same position number in both passes, matching its th_
         ' thumbnail.
-        start = 0
+        position = 0
         HTMLData = HTMLData & "</TR><TR>" & vbCrLf
         HTMLData = HTMLData & "<center>&nbsp;</center>" & vbCrLf
-        For Each filter In files
-            start = start + 1
-            img = Image.FromFile(filter)
+        For Each filePath In files
+            position = position + 1
+            img = Image.FromFile(filePath)
 
-            srcpos = filter.LastIndexOf(Path.DirectorySeparatorChar)
-            newfilename = filter.Substring(srcpos + 1)
+            srcpos = filePath.LastIndexOf(Path.DirectorySeparatorChar)
+            fileName = filePath.Substring(srcpos + 1)
             If img.Width >= img.Height Then
-                A = A + 1
-                HTMLData = HTMLData & "<TD><CENTER><A HREF='" & newfilename & "'>" & _
-                "<IMG SRC='" & "th_" & start & newfilename & "' ALT='" & ImgAltTag & start & "'   BORDER=0>" & _
+                landscapeCount = landscapeCount + 1
+                HTMLData = HTMLData & "<TD><CENTER><A HREF='" & fileName & "'>" & _
+                "<IMG SRC='" & "th_" & position & fileName & "' ALT='" & ImgAltTag & position & "'   BORDER=0>" & _
                 "<BR></A></CENTER></TD>" & vbCrLf
-                If A = 3 Then
+                If landscapeCount = 3 Then
                     HTMLData = HTMLData & "</TR><TR>" & vbCrLf
-                    A = 0
+                    landscapeCount = 0
                 End If
             End If
             img.Dispose()
@@ -98,12 +98,12 @@ Public Class ChtmlHelper
     Public Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, _
            Optional ByRef ErrInfo As String = "") As Boolean
         Dim bAns As Boolean = False
-        Dim objReader As StreamWriter
+        Dim objWriter As StreamWriter
         Try
             ' An existing file at FullPath is overwritten.
-            objReader = New StreamWriter(FullPath)
-            objReader.Write(strData)
-            objReader.Close()
+            objWriter = New StreamWriter(FullPath)
+            objWriter.Write(strData)
+            objWriter.Close()
             bAns = True
         Catch Ex As Exception
             ErrInfo = Ex.Message
