@@ -5,15 +5,15 @@ Public Class CImgHelper
     Public Function SavePhoto(ByVal src As String, ByVal dest As String, ByVal w As Integer) As Boolean
 
         Dim img As Image = Image.FromFile(src)
-        Dim z As Bitmap
+        Dim thumb As Bitmap
 
         ' Only wider images are scaled; narrower or equal ones are saved at their own size.
         If img.Width > w Then
-            ' h is the shrink ratio; e.g. 4000x3000 with w=800 gives h=5 and an 800x600 bitmap.
-            Dim h As Double = img.Width / w
-            z = New Bitmap(w, CInt(img.Height / h))
-            Dim r As New Rectangle(0, 0, w, z.Height)
-            Dim g As Graphics = Graphics.FromImage(z)
+            ' e.g. 4000x3000 with w=800 gives a ratio of 5 and an 800x600 bitmap.
+            Dim ratio As Double = img.Width / w
+            thumb = New Bitmap(w, CInt(img.Height / ratio))
+            Dim r As New Rectangle(0, 0, w, thumb.Height)
+            Dim g As Graphics = Graphics.FromImage(thumb)
 
             g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             g.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
@@ -22,7 +22,7 @@ Public Class CImgHelper
             g.DrawImage(img, r, 0, 0, img.Width, img.Height, GraphicsUnit.Pixel)
             g.Dispose()
         Else
-            z = img
+            thumb = img
         End If
 
         '保存到文件里
@@ -50,10 +50,10 @@ Public Class CImgHelper
         newParam = New EncoderParameter(newQualityEncoder, newQuality)
         newParams.Param(0) = newParam
         Try
-            z.Save(dest, codec, newParams)
+            thumb.Save(dest, codec, newParams)
         Finally
             ' Clean up
-            z.Dispose()
+            thumb.Dispose()
             img.Dispose()
         End Try
 
